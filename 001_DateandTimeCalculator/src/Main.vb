@@ -15,6 +15,15 @@ Public Module [Main]
         Dim ImageIndex As Integer
     End Structure
 
+    ''' <summary>
+    ''' One operand of a calculation: a date or a time interval, as SelectionType tells.
+    ''' </summary>
+    Public Structure SelectionInfo
+        Dim SelectionType As SelectionType
+        Dim DateTime As Date
+        Dim TimeInterval As TimeSpan
+    End Structure
+
     Public Sub CloseTranslucentForm(ByVal aForm As Form)
         aForm.Close()
         aForm.Dispose()
@@ -76,9 +85,24 @@ Public Module [Main]
         Return c_SynodicMonthDays + 0.000000002162 * aDate.Year
     End Function
     Public Function MoonAge(ByVal aDate As Date) As Double
-        ' Mod keeps the sign of the dividend, so dates before the reference Julian day give a
-        ' negative age.
-        Return (JulianDay(aDate) - 2444912.859) Mod SynodicMonth(aDate)
+        ' Counts from the new moon of 6 January 2000, 18:14 UT (Julian day 2451550.26). Mod keeps
+        ' the sign of the dividend, so dates before the reference Julian day give a negative age.
+        Return (JulianDay(aDate) - 2451550.26) Mod SynodicMonth(aDate)
+    End Function
+
+    ''' <summary>
+    ''' The phase is the eighth of the synodic month the age falls in, NewMoon centred on age 0;
+    ''' the image index is the whole days of age, 0 to 29.
+    ''' </summary>
+    Public Function GetMoonInfo(ByVal aDate As Date) As MoonInfo
+        Dim vmi As MoonInfo
+        Dim age As Double = MoonAge(aDate)
+        If age < 0 Then age += SynodicMonth(aDate)
+        vmi.Age = TimeSpan.FromDays(age)
+        vmi.Phase = vMoonPhases.GetByDBID(CInt(Math.Floor(age / SynodicMonth(aDate) * 8 + 0.5)) Mod 8 + MoonPhaseType.NewMoon)
+        vmi.ImageIndex = CInt(Math.Floor(age))
+        vmi.CalculationDate = aDate
+        Return vmi
     End Function
 
     Public Enum MoonPhaseType

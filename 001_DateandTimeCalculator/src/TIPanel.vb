@@ -203,8 +203,9 @@ Public Class TIPanel
         nSeconds.Value = _ti.Seconds
         nMinutes.Value = _ti.Minutes
         nHours.Value = _ti.Hours
-        ' For example, 17 days shows as 2 weeks and 3 days. Below 7 days the weeks field is 0.
-        If _ti.TotalDays >= 7 Then
+        ' For example, 17 days shows as 2 weeks and 3 days, and -17 days as -2 weeks and -3 days.
+        ' Within 7 days either way the weeks field is 0.
+        If Math.Abs(_ti.TotalDays) >= 7 Then
             nDays.Value = _ti.Days Mod 7
             ' The subtraction makes the division exact, so no rounding takes place.
             nWeeks.Value = (_ti.Days - _ti.Days Mod 7) / 7

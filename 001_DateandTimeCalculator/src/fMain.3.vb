@@ -82,7 +82,7 @@ Partial Public Class fMain
                 ' Each task needs a PNG named by its Image column under Graphics\Tasks.
                 ' Image.FromFile throws if the file is missing and keeps the file open while the
                 ' image is in use.
-                .Image = Image.FromFile(Application.StartupPath & "\Graphics\Tasks\" & Dm("Image") & ".png")
+                .Image = Image.FromFile(IO.Path.Combine(Application.StartupPath, "Graphics", "Tasks", Dm("Image") & ".png"))
                 .ImagePosition = eImagePosition.Top
                 .Size = New Size(80, 80)
             End With
