@@ -43,11 +43,6 @@ Public Class DatePanel
     ''' and clock, rebuilds the details and raises ValueChanged.
     ''' </summary>
     Private Sub SetDate()
-        ' A non-empty Title owns the header. Without one the header shows the value, for example
-        ' "05 Mar 2010 14:07:09".
-        If _text = "" Then
-            pName.Text = Format(_date, "dd MMM yyyy HH:mm:ss")
-        End If
         ' _silent must be set before the editor and calendar are written, or UDE_ValueChanged and
         ' MC_DaySelected would call SetDate again from inside this call.
         _silent = True
@@ -72,6 +67,11 @@ Public Class DatePanel
                     Main.STM("Trial version does not allow dates with the following years: 1985, 1990, 1992, 1999, 2005, 2012!", 5)
                     _date = (New Date(1980, _date.Month, _date.Day)).AddHours(_date.Hour).AddMinutes(_date.Minute).AddSeconds(_date.Second)
             End Select
+        End If
+        ' A non-empty Title owns the header. Without one the header shows the value as the year
+        ' rules left it, for example "05 Mar 2010 14:07:09".
+        If _text = "" Then
+            pName.Text = Format(_date, "dd MMM yyyy HH:mm:ss")
         End If
         UDE.DateTime = _date
         MC.SelectDate(_date)
@@ -101,6 +101,7 @@ Public Class DatePanel
 
         ' The info text is outside the Try, so it is refreshed even when the moon part fails.
         Dim di As New DateInfo(_date)
+        PG.SelectedObject = di
         ' The first line assigns rather than appends, which clears the previous text.
         TInfo.Text = "Workday: " & di.IsWorkDay.ToString & vbNewLine
         TInfo.Text &= "Leap Year: " & di.IsLeapYear.ToString & vbNewLine

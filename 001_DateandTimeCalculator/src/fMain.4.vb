@@ -650,7 +650,9 @@ Partial Public Class fMain
 #Region "Due date calculation"
 
     Private Sub CopyDD()
-
+        ' Copies the due date and the fetal age that SetDDInfo computed to the clipboard.
+        System.Windows.Forms.Clipboard.SetText("Due date: " & Format(dDDDue.CurrentDate, My.Settings.LongDateFormat) & vbCrLf & _
+            "Fetal age: " & tDDFetal.TimeInterval.ToString)
     End Sub
 
     Private Sub SetDDInfo()

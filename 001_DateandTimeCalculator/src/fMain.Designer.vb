@@ -1716,6 +1716,7 @@ Partial Class fMain
         Me.Controls.Add(Me.Ribbon)
         Me.Controls.Add(Me.Status)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.Name = "fMain"
         Me.Text = "Date & Time Calculator Trial"
