@@ -858,6 +858,10 @@ Namespace DevComponents.DotNetBar
         Public Property MinimumTooltipSize As Size
         Public Property PositionBelowControl As Boolean
 
+        Public Sub New()
+            ShowAlways = True
+        End Sub
+
         Public Sub SetSuperTooltip(ByVal target As Object, ByVal info As SuperTooltipInfo)
             Dim text As String = If(String.IsNullOrEmpty(info.BodyText), info.HeaderText, info.HeaderText & vbCrLf & info.BodyText)
             If TypeOf target Is BaseItem Then
