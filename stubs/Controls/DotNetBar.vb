@@ -638,12 +638,12 @@ Namespace DevComponents.DotNetBar
     ''' </summary>
     Public Class ItemHost
         Inherits Panel
-        Friend ReadOnly HostItems As SubItemsCollection
+        Public ReadOnly Property Items As SubItemsCollection
         Friend Vertical As Boolean
         Friend Shrink As Boolean
 
         Friend Sub New(ByVal items As SubItemsCollection)
-            HostItems = items
+            Me.Items = items
             AddHandler items.Changed, Sub(s, e)
                                           If IsHandleCreated Then Rebuild()
                                       End Sub
@@ -660,7 +660,7 @@ Namespace DevComponents.DotNetBar
         Private Sub Rebuild()
             SuspendLayout()
             Controls.Clear()
-            For Each it As BaseItem In HostItems
+            For Each it As BaseItem In Items
                 Controls.Add(it.GetView())
             Next
             ResumeLayout(False)
@@ -685,7 +685,7 @@ Namespace DevComponents.DotNetBar
             Dim x As Integer = 2, y As Integer = 2, rowH As Integer = 0, maxW As Integer = 0
             Dim origin As Point = AutoScrollPosition
             Dim rest As List(Of BaseItem) = Nothing
-            For Each it As BaseItem In HostItems
+            For Each it As BaseItem In Items
                 Dim v As Control = it.View
                 If v Is Nothing OrElse Not it.Visible Then Continue For
                 If rest IsNot Nothing Then
@@ -747,12 +747,6 @@ Namespace DevComponents.DotNetBar
             BackColor = Color.Transparent
         End Sub
 
-        Public ReadOnly Property Items() As SubItemsCollection
-            Get
-                Return HostItems
-            End Get
-        End Property
-
         Public Property LayoutOrientation() As eOrientation
             Get
                 Return If(Vertical, eOrientation.Vertical, eOrientation.Horizontal)
@@ -790,12 +784,6 @@ Namespace DevComponents.DotNetBar
             MyBase.New(New SubItemsCollection(Nothing))
             BackColor = Color.FromArgb(191, 219, 255)
         End Sub
-
-        Public ReadOnly Property Items() As SubItemsCollection
-            Get
-                Return HostItems
-            End Get
-        End Property
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
