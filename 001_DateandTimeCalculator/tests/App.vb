@@ -50,7 +50,12 @@ Public Module App
     End Sub
 
     Public Function ReminderOpen() As Boolean
-        Return Application.OpenForms.OfType(Of ContainerWindow)().Any(Function(w) w.Controls.OfType(Of TM)().Any())
+        Try
+            Return Application.OpenForms.OfType(Of ContainerWindow)().Any(Function(w) w.Controls.OfType(Of TM)().Any())
+        Catch ex As InvalidOperationException
+            ' The UI thread changed the open forms while they were read.
+            Return False
+        End Try
     End Function
 
     ''' <summary>
@@ -60,10 +65,7 @@ Public Module App
         Dim seen As Boolean = False
         Dim r As IAsyncResult = Form.BeginInvoke(action)
         Do Until r.AsyncWaitHandle.WaitOne(100)
-            Try
-                If ReminderOpen() Then seen = True
-            Catch ex As InvalidOperationException
-            End Try
+            If ReminderOpen() Then seen = True
         Loop
         Form.EndInvoke(r)
         Return seen

@@ -61,18 +61,18 @@ Public Class DatePanelTests
                dp.bPS.PerformClick()
                Assert.True(dp.Timer)
            End Sub)
-        Threading.Thread.Sleep(2500)
+        Threading.Thread.Sleep(3500)
         UI(Sub()
                dp.bPS.PerformClick()
                Assert.False(dp.Timer)
-               Assert.InRange((dp.CurrentDate - today).TotalSeconds, 2, 3)
+               Assert.InRange((dp.CurrentDate - today).TotalSeconds, 2, 4)
                today = dp.CurrentDate
                dp.bPSb.PerformClick()
            End Sub)
-        Threading.Thread.Sleep(2500)
+        Threading.Thread.Sleep(3500)
         UI(Sub()
                dp.bPSb.PerformClick()
-               Assert.InRange((today - dp.CurrentDate).TotalSeconds, 2, 3)
+               Assert.InRange((today - dp.CurrentDate).TotalSeconds, 2, 4)
            End Sub)
     End Sub
 

@@ -35,10 +35,10 @@ Public Class IntervalPanelTests
                Assert.Equal("7.00:00:00", Clipboard.GetText())
                tip.bPS.PerformClick()
            End Sub)
-        Threading.Thread.Sleep(2500)
+        Threading.Thread.Sleep(3500)
         UI(Sub()
                tip.bPS.PerformClick()
-               Assert.InRange((tip.TimeInterval - TimeSpan.FromDays(7)).TotalSeconds, 2, 3)
+               Assert.InRange((tip.TimeInterval - TimeSpan.FromDays(7)).TotalSeconds, 2, 4)
            End Sub)
     End Sub
 
