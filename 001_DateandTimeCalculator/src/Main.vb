@@ -45,8 +45,8 @@ Public Module [Main]
         fTranslusentMessageForm.ShowDialog()
     End Sub
     ''' <summary>
-    ''' These three differ only in the ref value of the order page address. Process.Start with an
-    ''' address opens it in the default browser.
+    ''' These three differ only in the ref value of the order page address, which they hand to
+    ''' Process.Start (here the stand-in in stubs/Shell/Process.vb).
     ''' </summary>
     Public Sub DoOrder()
         System.Diagnostics.Process.Start("http://www.valmelor.com/Order/sworder.aspx?id=21&t=u&ref=orderreminder")

@@ -32,8 +32,15 @@ Public Class StartTests
 
     <Fact>
     Public Sub OrderFullVersion_HandsTheOrderAddressToProcessStart()
-        ' Mono cannot open an address through Process.Start; it says so with a Win32Exception.
-        Dim ex As Exception = Assert.ThrowsAny(Of Exception)(Sub() UI(Sub() Click(App.Form.Ribbon, "bOrderFV")))
-        Assert.IsType(Of ComponentModel.Win32Exception)(ex.GetBaseException())
+        Dim out As New IO.StringWriter()
+        Dim stdout As IO.TextWriter = Console.Out
+        Console.SetOut(out)
+        Try
+            UI(Sub() Click(App.Form.Ribbon, "bOrderFV"))
+        Finally
+            Console.SetOut(stdout)
+        End Try
+        Assert.Equal("Order page: http://www.valmelor.com/Order/sworder.aspx?id=21&t=u&ref=menu", out.ToString().Trim())
+        UI(Sub() Assert.True(App.Form.Visible))
     End Sub
 End Class
