@@ -85,7 +85,8 @@ Public Class DateInfo
         ' Steps back to the last day of the previous month. For any date in January of year 1,
         ' this goes below Date.MinValue and throws.
         Dim refweek As Date = aDate.Subtract(System.TimeSpan.FromDays(aDate.Day))
-        Dim dayNum As Integer = refweek.DayOfWeek
+        ' Weeks start on the weekday of the 1st, so days 1 to 7 are week 1.
+        Dim dayNum As Integer = refweek.AddDays(1).DayOfWeek
         For i As Integer = 1 To aDate.Day
             dt = refweek.AddDays(i)
             If dt.DayOfWeek = dayNum Then
@@ -100,7 +101,8 @@ Public Class DateInfo
         Dim dt As Date
         ' Steps back to December 31 of the previous year. For any date in year 1, this throws.
         Dim refweek As Date = aDate.Subtract(System.TimeSpan.FromDays(aDate.DayOfYear))
-        Dim dayNum As Integer = refweek.DayOfWeek
+        ' Weeks start on the weekday of January 1, so January 1 to 7 are week 1.
+        Dim dayNum As Integer = refweek.AddDays(1).DayOfWeek
         For i As Integer = 1 To aDate.DayOfYear
             dt = refweek.AddDays(i)
             If dt.DayOfWeek = dayNum Then

@@ -75,8 +75,13 @@ Public Module [Main]
         Dim ld As Integer = aDate.Day
         Dim lm As Integer = aDate.Month
         Dim ly As Integer = aDate.Year
+        ' January and February count as months 13 and 14 of the year before.
+        If lm <= 2 Then
+            ly -= 1
+            lm += 12
+        End If
 
-        Return (2 - (ly / 100) + ((ly / 100) / 4) + ld + 365.25 * (ly + 4716) + 30.6001 * (lm + 1)) - 1524.5
+        Return (2 - (ly \ 100) + ((ly \ 100) \ 4) + ld + Int(365.25 * (ly + 4716)) + Int(30.6001 * (lm + 1))) - 1524.5
     End Function
 
     Public Function SynodicMonth(ByVal aDate As Date) As Double

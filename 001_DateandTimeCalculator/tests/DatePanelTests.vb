@@ -81,8 +81,8 @@ Public Class DatePanelTests
         UI(Sub()
                dp.CurrentDate = #1/6/2000 12:00:00 PM#
                Assert.Equal(New String() {"Workday: True", "Leap Year: True", "Day of Year: 6", "Day of week: Thursday", _
-                   "Day of week in month: 1st Thursday", "Day of week in month: 1", "Day of week in year: 1", "Week of month: 0", _
-                   "Week of year: 0", "Julian Date: 2000006", "Julian Day: 006"}, dp.TInfo.Lines.Where(Function(l) l <> "").ToArray())
+                   "Day of week in month: 1st Thursday", "Day of week in month: 1", "Day of week in year: 1", "Week of month: 1", _
+                   "Week of year: 1", "Julian Date: 2000006", "Julian Day: 006"}, dp.TInfo.Lines.Where(Function(l) l <> "").ToArray())
                Assert.NotNull(dp.pMoon.Image)
                Assert.Equal("New Moon" & vbCrLf & "The Moon lies between the Earth and the Sun and its lit side cannot be seen.", dp.STip.GetToolTip(dp.pMoon))
                dp.CurrentDate = #1/21/2000#
@@ -125,15 +125,15 @@ Public Class DatePanelTests
     <Fact>
     Public Sub GetMoonInfo_AtTheEndsOfTheMonthAndBeforeTheReference()
         Assert.NotNull(App.Form)
-        Dim m As MoonInfo = Main.GetMoonInfo(#1/8/2000#)
+        Dim m As MoonInfo = Main.GetMoonInfo(#1/7/2000#)
         Assert.Equal(New Object() {MoonPhaseType.NewMoon, 0}, New Object() {CType(m.Phase.ID, MoonPhaseType), m.ImageIndex})
-        m = Main.GetMoonInfo(#2/6/2000#)
+        m = Main.GetMoonInfo(#2/5/2000#)
         Assert.Equal(New Object() {MoonPhaseType.NewMoon, 29}, New Object() {CType(m.Phase.ID, MoonPhaseType), m.ImageIndex})
         m = Main.GetMoonInfo(#1/21/2000#)
-        Assert.Equal(New Object() {MoonPhaseType.FullMoon, 13}, New Object() {CType(m.Phase.ID, MoonPhaseType), m.ImageIndex})
+        Assert.Equal(New Object() {MoonPhaseType.FullMoon, 14}, New Object() {CType(m.Phase.ID, MoonPhaseType), m.ImageIndex})
         m = Main.GetMoonInfo(#12/25/1999#)
-        Assert.Equal(New Object() {MoonPhaseType.WanningGibbous, 18}, New Object() {CType(m.Phase.ID, MoonPhaseType), m.ImageIndex})
+        Assert.Equal(New Object() {MoonPhaseType.WanningGibbous, 16}, New Object() {CType(m.Phase.ID, MoonPhaseType), m.ImageIndex})
         Assert.Equal(#12/25/1999#, m.CalculationDate)
-        Assert.InRange(m.Age.TotalDays, 18.3, 18.4)
+        Assert.InRange(m.Age.TotalDays, 16.7, 16.8)
     End Sub
 End Class
