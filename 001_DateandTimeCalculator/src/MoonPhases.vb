@@ -69,7 +69,7 @@ Public Class MoonPhases
 
     End Function
     ''' <summary>
-    ''' Returns 0 when no item matches, the same as a match at the first position.
+    ''' Returns -1 when no item matches.
     ''' </summary>
     Public Function GetIndexByDBID(ByVal id As Long) As Integer
         Dim i As Integer
@@ -79,18 +79,21 @@ Public Class MoonPhases
                 Return i
             End If
         Next
+        Return -1
 
     End Function
 
     Public Sub RemoveByIDDB(ByVal id As Long)
         Dim i As Integer
 
-        ' Suppresses the event RemoveDB would raise. Only the first item with this ID is removed.
+        ' Suppresses the event RemoveDB would raise and raises it here once. Only the first item
+        ' with this ID is removed.
         _notify = False
 
         For i = 0 To Count - 1
             If Me.Item(i).ID = id Then
                 Me.RemoveDB(i)
+                RaiseEvent MoonPhasesChanged()
                 Exit For
             End If
         Next

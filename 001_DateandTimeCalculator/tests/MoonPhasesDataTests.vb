@@ -44,18 +44,18 @@ Public Class MoonPhasesDataTests
     End Sub
 
     <Fact>
-    Public Sub RemoveByIDDB_RemovesThatRowQuietly_AndLookupsFollow()
+    Public Sub RemoveByIDDB_RemovesThatRowAndTellsOnce_AndLookupsFollow()
         Dim phases As MoonPhases = Loaded()
         Dim changes As Integer = 0
         AddHandler phases.MoonPhasesChanged, Sub() changes += 1
         phases.RemoveByIDDB(3)
-        Assert.Equal(0, changes)
+        Assert.Equal(1, changes)
         Assert.Equal(7, phases.Count)
         Assert.Equal(7, Rows("SELECT * FROM MoonPhases").Count)
         Assert.Null(phases.GetByDBID(3))
         Assert.Equal("Waxing Gibbous", phases.GetByDBID(4).Name)
         Assert.Equal(2, phases.GetIndexByDBID(4))
-        Assert.Equal(0, phases.GetIndexByDBID(3))
+        Assert.Equal(-1, phases.GetIndexByDBID(3))
     End Sub
 
     <Fact>
