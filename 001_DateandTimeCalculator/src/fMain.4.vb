@@ -118,6 +118,7 @@ Partial Public Class fMain
         ' StartCalc must run again before the next calculation, because this clears the
         ' in-progress state.
         _calc = False 'We are no longer busy calculating
+        _selection2 = False 'No second operand is awaited
 
     End Sub
 

@@ -97,6 +97,16 @@ Public Class BasicCalculationsTests
                Assert.True(f.pc1.Visible)
                Assert.False(f.pc3.Visible)
                Assert.False(f.bCancel.Visible)
+               ' Cancelled while the second operand is awaited, the next start takes one operand a click.
+               f.bStartCalc.PerformClick()
+               Pick(f.DP1.pName)
+               f.bAdd.PerformClick()
+               Click(f.Ribbon, "bCancel")
+               f.bStartCalc.PerformClick()
+               Pick(f.TIP2.pName)
+               Assert.False(f.pc1.Visible)
+               Assert.Equal(PanelType.Normal, f.TIP3.PanelType)
+               Click(f.Ribbon, "bCancel")
            End Sub)
     End Sub
 
