@@ -459,10 +459,9 @@ Partial Public Class fMain
 
         ' Determine if there is any text selected in the RichTextBox.
         If tLog.SelectionLength > 0 Then
-            ' Clipboard.SetText rejects an empty string, so this call fails when the box holds no
-            ' text.
+            ' Clipboard.SetText rejects an empty string, so an empty box copies nothing.
             System.Windows.Forms.Clipboard.SetText(tLog.SelectedText)
-        Else
+        ElseIf tLog.TextLength > 0 Then
             System.Windows.Forms.Clipboard.SetText(tLog.Text)
         End If
 

@@ -35,6 +35,8 @@ Public Class CalculationsLogTests
                Assert.Equal("Entry 1", Clipboard.GetText())
                f.blClear.PerformClick()
                Assert.Equal("", f.tLog.Text)
+               f.blCopy.PerformClick()
+               Assert.Equal("Entry 1", Clipboard.GetText())
            End Sub)
         AddIntervals()
         UI(Sub() Assert.StartsWith("Entry 1 @ ", LastLogLine()))
