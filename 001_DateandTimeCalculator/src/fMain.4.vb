@@ -670,9 +670,9 @@ Partial Public Class fMain
         ' With the defaults the due date is 18 + 266 = 284 days after the last period.
         dDDDue.CurrentDate = duedatebenedict
 
-        ' Fetal age is 280 days minus the distance in days between today and the due date, in
-        ' either direction. A due date 100 days ahead gives 180 days.
-        tDDFetal.TimeInterval = New TimeSpan(280 - Math.Abs(DateDiff(DateInterval.Day, Now, duedatebenedict)), 0, 0, 0)
+        ' Fetal age is 280 days minus the days from today to the due date, so it keeps growing
+        ' past the due date. A due date 100 days ahead gives 180 days, 10 days ago 290 days.
+        tDDFetal.TimeInterval = New TimeSpan(280 - DateDiff(DateInterval.Day, Now, duedatebenedict), 0, 0, 0)
 
     End Sub
     Private Sub bDDCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bDDCopy.Click

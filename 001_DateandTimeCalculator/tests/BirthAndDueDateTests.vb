@@ -20,12 +20,12 @@ Public Class BirthAndDueDateTests
     <Fact>
     Public Sub DueDate_FollowsLastPeriodCycleAndLutealPhase_AndCopies()
         UI(Sub() Click(f.Ribbon, "RibbonTabItem2"))
-        ' The fetal age of a pregnancy in the trial's years is far below its range, so the trial
-        ' raises it each time.
+        ' A due date in the trial's years is long past, so the fetal age is far above its range and
+        ' the trial lowers it each time.
         Assert.True(ShowsReminder(Sub() f.dDD.CurrentDate = #1/1/2000 9:00:00 AM#))
         UI(Sub()
                Assert.Equal(#10/11/2000 9:00:00 AM#, f.dDDDue.CurrentDate)
-               Assert.Equal(TimeSpan.FromHours(12), f.tDDFetal.TimeInterval)
+               Assert.Equal(TimeSpan.FromDays(300), f.tDDFetal.TimeInterval)
            End Sub)
         ShowsReminder(Sub() f.tDDCycle.TimeInterval = TimeSpan.FromDays(35))
         UI(Sub() Assert.Equal(#10/18/2000 9:00:00 AM#, f.dDDDue.CurrentDate))
@@ -33,7 +33,7 @@ Public Class BirthAndDueDateTests
         UI(Sub()
                Assert.Equal(#10/14/2000 9:00:00 AM#, f.dDDDue.CurrentDate)
                f.bDDCopy.PerformClick()
-               Assert.Equal("Due date: " & Format(#10/14/2000 9:00:00 AM#, longDate) & vbCrLf & "Fetal age: 12:00:00", Clipboard.GetText())
+               Assert.Equal("Due date: " & Format(#10/14/2000 9:00:00 AM#, longDate) & vbCrLf & "Fetal age: 300.00:00:00", Clipboard.GetText())
            End Sub)
     End Sub
 End Class
