@@ -91,7 +91,11 @@ Public Class DatePanel
         ' previous image and tooltip in place.
         Try
             Dim vmi As Main.MoonInfo = Main.GetMoonInfo(_date)
-            pMoon.Image = New Icon(Application.StartupPath & "\Graphics\Moon\" & vmi.ImageIndex & ".ico").ToBitmap
+            Dim oldImage As Image = pMoon.Image
+            Using moonIcon As New Icon(Application.StartupPath & "\Graphics\Moon\" & vmi.ImageIndex & ".ico")
+                pMoon.Image = moonIcon.ToBitmap
+            End Using
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
             STip.SetSuperTooltip(pMoon, New DevComponents.DotNetBar.SuperTooltipInfo(vmi.Phase.Name, "", _
                 vmi.Phase.Description, Nothing, Nothing, DevComponents.DotNetBar.eTooltipColor.Office2007Top))

@@ -158,9 +158,12 @@ Public Module [Main]
         Dim moleCMD As OleDbCommand
         moleConn = New OleDbConnection(conString)
         moleConn.Open()
-        moleCMD = New OleDbCommand(sqlString, moleConn)
-        moleCMD.ExecuteNonQuery()
-        moleConn.Close()
+        Try
+            moleCMD = New OleDbCommand(sqlString, moleConn)
+            moleCMD.ExecuteNonQuery()
+        Finally
+            moleConn.Close()
+        End Try
     End Sub
 
 #End Region
