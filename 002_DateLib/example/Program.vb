@@ -5,7 +5,7 @@ Imports DateLib
 ''' </summary>
 Module Program
     Sub Main()
-        ' DateLib reads the dates it builds as "#m/d/y#" in the current culture.
+        ' DateLib reads dates given as text, and this prints dates, in the current culture.
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("en-US")
         Dim dates As New DLDateFunctions
 

@@ -24,7 +24,7 @@ Public Class DLDateFunctions
 
     ''' <summary>
     ''' The pieces are joined month first as "#m/d/y#", the form DateToInternal writes, whatever the
-    ''' current culture. Pieces that do not form a date make CDate fail inside InternalToDate.
+    ''' current culture. Pieces that do not form a date make InternalToDate fail.
     ''' </summary>
     Public Function BuildDate(ByVal dateMonth As String, _
                               ByVal dateDay As String, _
@@ -628,7 +628,7 @@ Public Class DLDateFunctions
 
     Public Function InternalToDate(ByVal stringToConvert As String) As Date
 
-        InternalToDate = CDate(FormatDateTime(CDate(stringToConvert), DateFormat.GeneralDate))
+        InternalToDate = CDate(FormatDateTime(Date.Parse(stringToConvert.Trim("#"c), System.Globalization.CultureInfo.InvariantCulture), DateFormat.GeneralDate))
 
     End Function
 

@@ -33,6 +33,8 @@ Public Class DateFunctionsTests
         Assert.Equal("3/5/2023", text)
         Dim empty As String = ""
         Assert.True(dates.DateStringOK(empty, "end", False))
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("en-GB")
+        Assert.Equal(#3/5/2023#, dates.BuildDate("3", "5", "2023"))
     End Sub
 
     <Fact>
@@ -62,6 +64,8 @@ Public Class DateFunctionsTests
         Assert.False(dates.DateRangesOverlap(#1/1/2023#, #1/31/2023#, #2/1/2023#, #2/28/2023#))
         Assert.True(dates.DateRangesOverlap(#1/10/2023#, #1/20/2023#, #1/1/2023#, #12/31/2023#))
         Assert.True(dates.DateRangesOverlap(#1/1/2023#, #1/31/2023#, Date.MinValue, #1/1/2023#))
+        Assert.True(dates.DateRangesOverlap(#1/1/2023#, Date.MinValue, #6/1/2050#, #6/2/2050#))
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("en-GB")
         Assert.True(dates.DateRangesOverlap(#1/1/2023#, Date.MinValue, #6/1/2050#, #6/2/2050#))
     End Sub
 
