@@ -529,7 +529,7 @@ Public Class DLDateFunctions
         Else
 
             'Might be blank... treat date as open-ended.
-            If fromDate.Trim().Length <= 0 Or fromDate = vbNullString Then
+            If fromDate = vbNullString OrElse fromDate.Trim().Length <= 0 Then
                 'Date range is open-ended in this direction.
                 blnFromDateValid = False
 
@@ -546,7 +546,7 @@ Public Class DLDateFunctions
         Else
 
             'Might be blank... treat date as open-ended.
-            If toDate.Trim().Length <= 0 Or toDate = vbNullString Then
+            If toDate = vbNullString OrElse toDate.Trim().Length <= 0 Then
                 'Date range is open-ended in this direction.
                 blnToDateValid = False
 

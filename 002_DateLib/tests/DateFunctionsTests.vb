@@ -55,6 +55,7 @@ Public Class DateFunctionsTests
         Assert.True(dates.InDateRange("", "12/31/2023", "1/1/1900"))
         Assert.False(dates.InDateRange("1/1/2023", "", "12/31/2022"))
         Assert.True(dates.InDateRange("", "", "1/1/2000"))
+        Assert.True(dates.InDateRange(Nothing, "12/31/2023", "1/1/1900"))
         Assert.False(dates.InDateRange("12/31/2023", "1/1/2023", "6/30/2023"))
     End Sub
 
