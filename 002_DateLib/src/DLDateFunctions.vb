@@ -795,8 +795,8 @@ Public Class DLDateFunctions
         strNbrValue = baseNbr.ToString()
         strSuffix = "th"
 
-        'Is nbr value 11, 12, or 13?  Use "th" for all numbers in the teens...
-        Select Case baseNbr
+        'Do the last two digits make 11, 12, or 13?  Use "th" for all numbers in the teens...
+        Select Case baseNbr Mod 100
             Case 11, 12, 13
 
                 'Use default of "th" for teen values.
