@@ -21,7 +21,7 @@ Public Class TIPanel
     Private _text As String = ""
     Private _silentex As Boolean = False
 
-    Private Sub PanelEx1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pName.Click
+    Private Sub pName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pName.Click
         C.Checked = True
     End Sub
     ''' <summary>

@@ -48,7 +48,7 @@ Partial Public Class fMain
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Clocks.Tick
+    Private Sub Clocks_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Clocks.Tick
 
     End Sub
 
@@ -131,11 +131,11 @@ Partial Public Class fMain
         TIP3.PanelType = PanelType.Normal
     End Sub
 
-    Private Sub ButtonItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bCancel.Click
+    Private Sub bCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bCancel.Click
         CancelCalc()
     End Sub
 
-    Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bStartCalc.Click
+    Private Sub bStartCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bStartCalc.Click
         StartCalc()
     End Sub
 
