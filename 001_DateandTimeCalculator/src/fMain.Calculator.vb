@@ -658,14 +658,14 @@ Partial Public Class fMain
     Private Sub SetDDInfo()
 
         Dim duedatebenedict As DateTime
-        Dim duedatechip As DateTime
+        Dim ovulationdate As DateTime
 
         'Time from the last period to the next period - time between ovulation and the last period
-        duedatechip = dDD.CurrentDate.AddDays(tDDCycle.TimeInterval.TotalDays).Subtract(tDDLuteal.TimeInterval)
+        ovulationdate = dDD.CurrentDate.AddDays(tDDCycle.TimeInterval.TotalDays).Subtract(tDDLuteal.TimeInterval)
 
-        'According to Naegele's rule the due date is 3 months from duedate chip
+        'According to Naegele's rule the due date is 3 months from ovulationdate
         'No take into account the year = 9 months and a week = 266 days
-        duedatebenedict = duedatechip.AddDays(266)
+        duedatebenedict = ovulationdate.AddDays(266)
 
         ' With the defaults the due date is 18 + 266 = 284 days after the last period.
         dDDDue.CurrentDate = duedatebenedict
