@@ -221,7 +221,7 @@ Public Class DLDateWizard
 
     Dim lclDateLib As DLDateFunctions
     Dim lclJulianDate As Long
-    Dim lclDateLetter As Date
+    Dim lclDate As Date
     Dim workString As New System.Text.StringBuilder(Now.Year.ToString)
 
     With workString
@@ -231,8 +231,8 @@ Public Class DLDateWizard
     End With
 
     lclDateLib = New DLDateFunctions
-    If lclDateLib.GoodJulianDate(lclJulianDate, lclDateLetter) = True Then
-      _dteBaseDate = lclDateLetter
+    If lclDateLib.GoodJulianDate(lclJulianDate, lclDate) = True Then
+      _dteBaseDate = lclDate
       SetTimestamp()
     Else
       SetDefaultBaseDate()
