@@ -144,14 +144,14 @@ Partial Public Class fMain
             ' o1 picks the first input: 1 is a date panel and 2 is a time span panel. Any other
             ' value adds no control, and pac2.Controls(0) below then throws.
             Select Case CInt(.Item("o1"))
-                Case 1
+                Case SelectionType.DateTime
                     DataP = New DatePanel
                     With DataP
                         .PanelType = PanelType.Selected
                         .CurrentDate = Now
                     End With
                     pac2.Controls.Add(DataP)
-                Case 2
+                Case SelectionType.TimeInterval
                     TIP = New TIPanel
                     With TIP
                         .PanelType = PanelType.Selected
@@ -175,23 +175,23 @@ Partial Public Class fMain
         With _curtaskrow
             l3.Text = "Now specify the " & .Item("Text2") & " and click the following button to complete the calculation: "
             Select Case CInt(.Item("o1"))
-                Case 1
+                Case SelectionType.DateTime
                     _tasko1.SelectionType = SelectionType.DateTime
                     _tasko1.DateTime = CType(pac2.Controls(0), DatePanel).CurrentDate
-                Case 2
+                Case SelectionType.TimeInterval
                     _tasko1.SelectionType = SelectionType.TimeInterval
                     _tasko1.TimeInterval = CType(pac2.Controls(0), TIPanel).TimeInterval
             End Select
             pac2.Controls.Clear()
             Select Case CInt(.Item("o2"))
-                Case 1
+                Case SelectionType.DateTime
                     DataP = New DatePanel
                     With DataP
                         .PanelType = PanelType.Selected
                         .CurrentDate = Now
                     End With
                     pac2.Controls.Add(DataP)
-                Case 2
+                Case SelectionType.TimeInterval
                     TIP = New TIPanel
                     With TIP
                         .PanelType = PanelType.Selected
@@ -211,10 +211,10 @@ Partial Public Class fMain
         With _curtaskrow
             l4.Text = "Results for your " & .Item("Title") & " calculation are displayed below." & vbNewLine & "You can copy results to clipboard, restart the calculation, or go back to Common Calculations page."
             Select Case CInt(.Item("o2"))
-                Case 1
+                Case SelectionType.DateTime
                     _tasko2.SelectionType = SelectionType.DateTime
                     _tasko2.DateTime = CType(pac2.Controls(0), DatePanel).CurrentDate
-                Case 2
+                Case SelectionType.TimeInterval
                     _tasko2.SelectionType = SelectionType.TimeInterval
                     _tasko2.TimeInterval = CType(pac2.Controls(0), TIPanel).TimeInterval
             End Select
@@ -240,9 +240,9 @@ Partial Public Class fMain
                             ' entered first. Example: 1 Jan 00:00 and 2 Jan 01:00 differ by 90000
                             ' s, shown as 1.01:00:00.
                             Select Case CInt(.Item("op"))
-                                Case 1
+                                Case OperationType.Add
                                     L.TimeInterval = TimeSpan.FromSeconds(Math.Abs(DateDiff(DateInterval.Second, _tasko1.DateTime, _tasko2.DateTime)))
-                                Case 2
+                                Case OperationType.Subtract
                                     L.TimeInterval = TimeSpan.FromSeconds(Math.Abs(DateDiff(DateInterval.Second, _tasko1.DateTime, _tasko2.DateTime)))
                             End Select
                             If My.Settings.CalculationLog = True Then
@@ -257,14 +257,14 @@ Partial Public Class fMain
                             End With
                             pac2.Controls.Add(DP)
                             Select Case CInt(.Item("op"))
-                                Case 1
+                                Case OperationType.Add
                                     ' AddSeconds and Subtract throw ArgumentOutOfRangeException
                                     ' when the result falls outside the DateTime range.
                                     DP.CurrentDate = _tasko1.DateTime.AddSeconds(_tasko2.TimeInterval.TotalSeconds)
                                     If My.Settings.CalculationLog = True Then
                                         Log(_curtaskrow.Item("Title") & ": [" & _curtaskrow.Item("Text1") & "] + [" & _curtaskrow.Item("Text2") & "] => [" & _tasko1.DateTime & "] + [" & _tasko2.TimeInterval.ToString & "] = [" & DP.CurrentDate & "]")
                                     End If
-                                Case 2
+                                Case OperationType.Subtract
                                     DP.CurrentDate = _tasko1.DateTime.Subtract(_tasko2.TimeInterval)
                                     If My.Settings.CalculationLog = True Then
                                         Log(_curtaskrow.Item("Title") & ": [" & _curtaskrow.Item("Text1") & "] - [" & _curtaskrow.Item("Text2") & "] => [" & _tasko1.DateTime & "] - [" & _tasko2.TimeInterval.ToString & "] = [" & DP.CurrentDate & "]")
@@ -280,14 +280,14 @@ Partial Public Class fMain
                             End With
                             pac2.Controls.Add(DP)
                             Select Case CInt(.Item("op"))
-                                Case 1
+                                Case OperationType.Add
                                     ' Here the span was entered first and the date second, so the
                                     ' date is always the base and the span shifts it.
                                     DP.CurrentDate = _tasko2.DateTime.AddSeconds(_tasko1.TimeInterval.TotalSeconds)
                                     If My.Settings.CalculationLog = True Then
                                         Log(_curtaskrow.Item("Title") & ": [" & _curtaskrow.Item("Text1") & "] + [" & _curtaskrow.Item("Text2") & "] => [" & _tasko1.TimeInterval.ToString & "] + [" & _tasko2.DateTime & "] = [" & DP.CurrentDate & "]")
                                     End If
-                                Case 2
+                                Case OperationType.Subtract
                                     DP.CurrentDate = _tasko2.DateTime.Subtract(_tasko1.TimeInterval)
                                     If My.Settings.CalculationLog = True Then
                                         Log(_curtaskrow.Item("Title") & ": [" & _curtaskrow.Item("Text1") & "] - [" & _curtaskrow.Item("Text2") & "] => [" & _tasko1.TimeInterval.ToString & "] - [" & _tasko2.DateTime & "] = [" & DP.CurrentDate & "]")
@@ -300,12 +300,12 @@ Partial Public Class fMain
                             End With
                             pac2.Controls.Add(TIP)
                             Select Case CInt(.Item("op"))
-                                Case 1
+                                Case OperationType.Add
                                     TIP.TimeInterval = _tasko1.TimeInterval.Add(_tasko2.TimeInterval)
                                     If My.Settings.CalculationLog = True Then
                                         Log(_curtaskrow.Item("Title") & ": [" & _curtaskrow.Item("Text1") & "] + [" & _curtaskrow.Item("Text2") & "] => [" & _tasko1.TimeInterval.ToString & "] + [" & _tasko2.TimeInterval.ToString & "] = [" & TIP.TimeInterval.ToString & "]")
                                     End If
-                                Case 2
+                                Case OperationType.Subtract
                                     ' Span subtraction may go negative. Example: 01:00:00 minus
                                     ' 02:30:00 gives -01:30:00.
                                     TIP.TimeInterval = _tasko1.TimeInterval.Subtract(_tasko2.TimeInterval)
