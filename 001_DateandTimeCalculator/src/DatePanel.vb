@@ -109,22 +109,22 @@ Public Class DatePanel
         ' The first line assigns rather than appends, which clears the previous text.
         TInfo.Text = "Workday: " & di.IsWorkDay.ToString & vbNewLine
         TInfo.Text &= "Leap Year: " & di.IsLeapYear.ToString & vbNewLine
-        TInfo.Text &= "Day of Year: " & CStr(di.DayInYear) & vbNewLine
+        TInfo.Text &= "Day of Year: " & di.DayInYear & vbNewLine
         TInfo.Text &= "Day of week: " & di.WeekDay & vbNewLine
         TInfo.Text &= "Day of week in month: " & di.DayOfWeekInMonth & vbNewLine
-        TInfo.Text &= "Day of week in month: " & CStr(di.WeekDayInMonth) & vbNewLine
-        TInfo.Text &= "Day of week in year: " & CStr(di.WeekDayInYear) & vbNewLine
-        TInfo.Text &= "Week of month: " & CStr(di.WeekInMonth) & vbNewLine
-        TInfo.Text &= "Week of year: " & CStr(di.WeekInYear) & vbNewLine
-        TInfo.Text &= "Julian Date: " & CStr(di.JulianDate) & vbNewLine
-        TInfo.Text &= "Julian Day: " & CStr(di.JulianDay) & vbNewLine
+        TInfo.Text &= "Day of week in month: " & di.WeekDayInMonth & vbNewLine
+        TInfo.Text &= "Day of week in year: " & di.WeekDayInYear & vbNewLine
+        TInfo.Text &= "Week of month: " & di.WeekInMonth & vbNewLine
+        TInfo.Text &= "Week of year: " & di.WeekInYear & vbNewLine
+        TInfo.Text &= "Julian Date: " & di.JulianDate & vbNewLine
+        TInfo.Text &= "Julian Day: " & di.JulianDay & vbNewLine
     End Sub
 
     Private Sub UDE_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UDE.ValueChanged
         ' Only changes made in the editor arrive here with _silent False. Updates made by SetDate
         ' are ignored.
         If Not _silent Then
-            _date = CType(UDE.DateTime, Date)
+            _date = UDE.DateTime
             SetDate()
         End If
     End Sub
